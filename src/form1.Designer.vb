@@ -76,7 +76,7 @@ Partial Class form1
         Me.lbldays.ForeColor = System.Drawing.Color.LightSlateGray
         Me.lbldays.Location = New System.Drawing.Point(41, 20)
         Me.lbldays.Name = "lbldays"
-        Me.lbldays.Size = New System.Drawing.Size(44, 22)
+        Me.lbldays.Size = New System.Drawing.Size(44, 26)
         Me.lbldays.Text = "0"
         Me.lbldays.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -86,7 +86,7 @@ Partial Class form1
         Me.lblhrs.ForeColor = System.Drawing.Color.LightSlateGray
         Me.lblhrs.Location = New System.Drawing.Point(89, 20)
         Me.lblhrs.Name = "lblhrs"
-        Me.lblhrs.Size = New System.Drawing.Size(34, 22)
+        Me.lblhrs.Size = New System.Drawing.Size(34, 26)
         Me.lblhrs.Text = "0"
         Me.lblhrs.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -96,7 +96,7 @@ Partial Class form1
         Me.lblmins.ForeColor = System.Drawing.Color.LightSlateGray
         Me.lblmins.Location = New System.Drawing.Point(130, 20)
         Me.lblmins.Name = "lblmins"
-        Me.lblmins.Size = New System.Drawing.Size(37, 22)
+        Me.lblmins.Size = New System.Drawing.Size(37, 26)
         Me.lblmins.Text = "0"
         Me.lblmins.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -106,7 +106,7 @@ Partial Class form1
         Me.lblsecs.ForeColor = System.Drawing.Color.LightSlateGray
         Me.lblsecs.Location = New System.Drawing.Point(178, 20)
         Me.lblsecs.Name = "lblsecs"
-        Me.lblsecs.Size = New System.Drawing.Size(33, 22)
+        Me.lblsecs.Size = New System.Drawing.Size(33, 26)
         Me.lblsecs.Text = "0"
         Me.lblsecs.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -122,7 +122,7 @@ Partial Class form1
         Me.lblyrs.ForeColor = System.Drawing.Color.LightSlateGray
         Me.lblyrs.Location = New System.Drawing.Point(7, 20)
         Me.lblyrs.Name = "lblyrs"
-        Me.lblyrs.Size = New System.Drawing.Size(28, 22)
+        Me.lblyrs.Size = New System.Drawing.Size(28, 26)
         Me.lblyrs.Text = "0"
         Me.lblyrs.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -179,6 +179,7 @@ Partial Class form1
         '
         'Panel1
         '
+        Me.Panel1.BackColor = System.Drawing.Color.White
         Me.Panel1.Controls.Add(Me.Label2)
         Me.Panel1.Controls.Add(Me.lblyrs)
         Me.Panel1.Controls.Add(Me.lbldays)
