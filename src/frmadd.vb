@@ -135,6 +135,7 @@ Public Class frmadd
                         evnt(lb, 0) = TextBox1.Text
                         ' Column 1 holds the target time and column 3 holds the reminder minutes.
                         evnt(lb, 1) = DateTimePicker1.Value
+                        If textboxrem.Text = "" Then textboxrem.Text = 0
                         evnt(lb, 3) = textboxrem.Text
                         Exit For
                     End If
