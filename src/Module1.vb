@@ -34,7 +34,6 @@ Module Module1
     ' Reads the rows back, packed from row 0.
     Public Sub loadusers()
         Dim i, k As Integer
-        ReDim evnt(200, 4)
         Dim sr As New StreamReader("\windows\rftevents.txt")
         Do While sr.Peek() >= 0 And i < 200
             For k = 0 To 4
