@@ -77,9 +77,9 @@ Public Class form1
             frmadd.InputPanel1.Enabled = True
             frmadd.TextBox1.Focus()
             For i = 0 To 199
-                ' Events are matched by name, so with duplicate names the first matching row is
-                ' always the one edited.
-                If evnt(i, 0) = ListBox1.SelectedItem Then Exit For
+                ' List position i is evnt row i, so the selected event is found even when two share
+                ' a name.
+                If i = ListBox1.SelectedIndex Then Exit For
             Next
             frmadd.TextBox1.Text = ListBox1.SelectedItem
             frmadd.Panel1.Visible = False
@@ -158,7 +158,7 @@ Public Class form1
             Call PlaySound(Nothing, sndtype, &H1)
             dts = ""
             For j = 0 To 199 Step 1
-                If evnt(j, 0) = ListBox1.SelectedItem Then
+                If j = ListBox1.SelectedIndex Then
                     num = j
                     Exit For
                 End If
@@ -252,7 +252,7 @@ Public Class form1
             If remdt > eventdt And evnt(j, 3) <> 0 Then
                 Me.Show()
                 Me.ListBox1.SelectedIndex = j
-                boo = PlaySound("\windows\alarm1", sndtype, &H8)
+                boo = PlaySound("\windows\alarm1", sndtype, &H9)
                 Call SetSystemPowerState(Nothing, &H10000, &H1000)
                 evnt(j, 3) = 0
                 lbltod.Text = "Event approaching"
@@ -263,7 +263,7 @@ Public Class form1
                 If evnt(j, 2) <> "1" Then
                     Me.Show()
                     Me.ListBox1.SelectedIndex = j
-                    boo = PlaySound("\windows\alarm2", sndtype, &H8)
+                    boo = PlaySound("\windows\alarm2", sndtype, &H9)
                     Call SetSystemPowerState(Nothing, &H10000, &H1000)
                     evnt(j, 2) = "1"
                     Exit For
@@ -312,7 +312,7 @@ Public Class form1
             dts = ""
             strselect = ListBox1.SelectedItem
             For num = 0 To 199
-                If evnt(num, 0) = strselect Then Exit For
+                If num = ListBox1.SelectedIndex Then Exit For
             Next num
 
             ptr = num

@@ -52,9 +52,10 @@ Public Class frmadd
             Dim d1 As Integer
             Dim day As String = ""
             Dim lb3 As Integer
-            ' The first row whose description matches the selected item is the one removed.
+            ' The row at the selected list position is the one removed, even when two events share
+            ' a name.
             For lb = 0 To 199
-                If evnt(lb, 0) = form1.ListBox1.SelectedItem Then
+                If lb = form1.ListBox1.SelectedIndex Then
                     lb2 = lb
                     Exit For
                 End If
@@ -146,7 +147,7 @@ Public Class frmadd
             If Panel1.Visible = True Then
                 Dim dt As Date
                 dt = Now
-                Dim lb1 As Integer
+                Dim lb1 As Double
                 Dim dt2 As Date
                 ' Empty fields become 0 so the conversion does not fail. Years are added first,
                 ' then days, hours, minutes and seconds. For example, 10:00 plus 0 years, 2 days

@@ -13,7 +13,7 @@ Public Class AlarmTests
         Assert.Equal("Event approaching", f.lbltod.Text)
         Assert.Equal("0", CStr(evnt(1, 3)))
         Tick()
-        Assert.Equal("PlaySound \windows\alarm1 flags &H8|SetSystemPowerState &H10000 options &H1000|", Errors.ToString().Replace(Environment.NewLine, "|"))
+        Assert.Equal("PlaySound \windows\alarm1 flags &H9|SetSystemPowerState &H10000 options &H1000|", Errors.ToString().Replace(Environment.NewLine, "|"))
     End Sub
 
     <Fact>
@@ -25,7 +25,7 @@ Public Class AlarmTests
         Errors.GetStringBuilder().Clear()
         Tick()
         Tick()
-        Assert.Equal("PlaySound \windows\alarm2 flags &H8|SetSystemPowerState &H10000 options &H1000|", Errors.ToString().Replace(Environment.NewLine, "|"))
+        Assert.Equal("PlaySound \windows\alarm2 flags &H9|SetSystemPowerState &H10000 options &H1000|", Errors.ToString().Replace(Environment.NewLine, "|"))
         Assert.Equal(1, f.ListBox1.SelectedIndex)
         Assert.Equal("1", evnt(1, 2))
         Assert.Equal("Event has been reached", f.lbltod.Text)

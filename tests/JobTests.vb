@@ -149,6 +149,23 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub SameNames_TheSelectedEventIsShownEditedAndDeleted()
+        Dim f = Start()
+        Dim first = Now.AddDays(5), second = Now.AddDays(1)
+        AddByDate("Trip", first, "0")
+        AddByDate("Trip", second, "0")
+        Assert.Equal(1, ptr)
+        Click(f.PictureBox3)
+        Assert.Equal(second.ToString("yyyyMMddHHmmss"), Forms.frmadd.DateTimePicker1.Value.ToString("yyyyMMddHHmmss"))
+        Click(Forms.frmadd.Button3)
+        Assert.Equal(first.ToString("yyyyMMddHHmmss"), CDate(evnt(0, 1)).ToString("yyyyMMddHHmmss"))
+        Assert.Equal(second.ToString("yyyyMMddHHmmss"), CDate(evnt(1, 1)).ToString("yyyyMMddHHmmss"))
+        Click(f.PictureBox2)
+        Assert.Equal(first.ToString("yyyyMMddHHmmss"), CDate(evnt(0, 1)).ToString("yyyyMMddHHmmss"))
+        Assert.Equal("", evnt(1, 0))
+    End Sub
+
+    <Fact>
     Public Sub Delete_KeepsRowsPackedAndTheLastOneResetsTheWindow()
         Dim f = Start()
         AddByDate("Trip", Now.AddDays(2), "0")
