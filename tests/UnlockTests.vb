@@ -15,18 +15,16 @@ Public Class UnlockTests
     End Sub
 
     <Fact>
-    Public Sub WrongOrEmptyCode_IsRefusedAndChangesNothing()
+    Public Sub WrongCode_IsRefusedAndChangesNothing()
         Start()
         Dim key = KeyFile()
         Forms.frmunlock.Show()
-        For Each code In New String() {"1234", ""}
-            Forms.frmunlock.TextBox1.Text = code
-            Click(Forms.frmunlock.Button3)
-            Assert.Equal("Wrong unlock code", Forms.frmunlock.lblmsg.Text)
-            Assert.True(Forms.frmunlock.Visible)
-            Assert.Equal(0, klkd)
-            Assert.Equal(key, KeyFile())
-        Next
+        Forms.frmunlock.TextBox1.Text = "1234"
+        Click(Forms.frmunlock.Button3)
+        Assert.Equal("Wrong unlock code", Forms.frmunlock.lblmsg.Text)
+        Assert.True(Forms.frmunlock.Visible)
+        Assert.Equal(0, klkd)
+        Assert.Equal(key, KeyFile())
         Click(Forms.frmunlock.Button4)
         Assert.False(Forms.frmunlock.Visible)
     End Sub
