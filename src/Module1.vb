@@ -32,7 +32,7 @@ Module Module1
     End Sub
 
     ' Reads the rows back, packed from row 0.
-    Public Sub loadusers()
+    Public Sub loadevents()
         Dim i, k As Integer
         Dim sr As New StreamReader("\windows\rftevents.txt")
         Do While sr.Peek() >= 0 And i < 200

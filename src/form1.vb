@@ -43,7 +43,7 @@ Public Class form1
         ' Otherwise it keeps whatever value it had before.
         If j = k Then klkd = 1
         If File.Exists("\windows\rftevents.txt") = True Then
-            Call loadusers()
+            Call loadevents()
             ' Loading stops at the first empty name, so rows must stay packed from row 0 with no
             ' gaps.
             For i = 0 To 199
@@ -235,7 +235,6 @@ Public Class form1
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim sndtype As IntPtr
-        Dim boo As Boolean
         Dim testdt, eventdt As Date
         Dim remdt As Date
         Dim tdif As Integer
@@ -252,7 +251,7 @@ Public Class form1
             If remdt > eventdt And evnt(j, 3) <> 0 Then
                 Me.Show()
                 Me.ListBox1.SelectedIndex = j
-                boo = PlaySound("\windows\alarm1", sndtype, &H9)
+                Call PlaySound("\windows\alarm1", sndtype, &H9)
                 Call SetSystemPowerState(Nothing, &H10000, &H1000)
                 evnt(j, 3) = 0
                 lbltod.Text = "Event approaching"
@@ -263,7 +262,7 @@ Public Class form1
                 If evnt(j, 2) <> "1" Then
                     Me.Show()
                     Me.ListBox1.SelectedIndex = j
-                    boo = PlaySound("\windows\alarm2", sndtype, &H9)
+                    Call PlaySound("\windows\alarm2", sndtype, &H9)
                     Call SetSystemPowerState(Nothing, &H10000, &H1000)
                     evnt(j, 2) = "1"
                     Exit For
@@ -364,8 +363,8 @@ Public Class form1
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
         Call SetSystemPowerState(Nothing, &H100000, &H1000)
-        Dim sndtyppe As IntPtr
-        Call PlaySound(Nothing, sndtyppe, &H1)
+        Dim sndtype As IntPtr
+        Call PlaySound(Nothing, sndtype, &H1)
     End Sub
 
 End Class
